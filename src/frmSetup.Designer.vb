@@ -85,7 +85,6 @@ Partial Class frmSetup
         '
         Me.lnkTools.BackColor = System.Drawing.Color.Transparent
         Me.lnkTools.Cursor = System.Windows.Forms.Cursors.Hand
-        Me.lnkTools.Enabled = False
         Me.lnkTools.LinkBehavior = System.Windows.Forms.LinkBehavior.HoverUnderline
         Me.lnkTools.Location = New System.Drawing.Point(360, 176)
         Me.lnkTools.Name = "lnkTools"

@@ -57,7 +57,7 @@ Public Class frmSetup
     End Sub
 
     Private Function checkForNetworkConnection() As Boolean
-        Dim bConnected As Boolean = False
+        Dim bConnected As Boolean = My.Computer.Network.IsAvailable
 
         Return bConnected
     End Function

@@ -57,9 +57,7 @@ Public Class frmSetup
     End Sub
 
     Private Function checkForNetworkConnection() As Boolean
-        Dim bConnected As Boolean = My.Computer.Network.IsAvailable
-
-        Return bConnected
+        Return My.Computer.Network.IsAvailable
     End Function
 
     'Launches the setup based on the directory supplied, after performing rudimentary error checking.

@@ -61,14 +61,14 @@ Public Class frmSetup
     End Function
 
     'Launches the setup based on the directory supplied, after performing rudimentary error checking.
-    Private Sub launchExternalSetup(ByVal WorkingDirectory, ByVal FileName)
+    Private Sub launchExternalSetup(ByVal WorkingDirectory As String, ByVal FileName As String)
 
         Try
             ' The file name is bare, so with the default shell execute the working directory is
             ' where the installer is looked for. Both are set on every call because the one
             ' launcher process is reused.
-            pSetupLauncher.StartInfo.WorkingDirectory = CType(WorkingDirectory, String)
-            pSetupLauncher.StartInfo.FileName = CType(FileName, String)
+            pSetupLauncher.StartInfo.WorkingDirectory = WorkingDirectory
+            pSetupLauncher.StartInfo.FileName = FileName
             pSetupLauncher.Start()
         Catch oEx As Exception
             ' Any start failure, such as a missing file, is shown here and the launcher stays
